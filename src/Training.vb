@@ -57,9 +57,9 @@ Public Class Training
                     Dim file As String
                     Dim fileLoc As Object
                     file = foundFile
-                    ' Keeps only the file name after the last backslash and drops .txt. For
-                    ' example, ...\SpeedReadingMaster\本.txt is listed as 本.
-                    fileLoc = file.LastIndexOf("\") + 1
+                    ' Keeps only the file name after the last directory separator and drops
+                    ' .txt. For example, ...\SpeedReadingMaster\本.txt is listed as 本.
+                    fileLoc = file.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1
                     file = file.Substring(fileLoc)
                     file = file.Replace(".txt", "")
                     BookCB.Items.Add(file)
