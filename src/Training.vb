@@ -810,11 +810,11 @@ Public Class Training
 
             Do
 
-                ' Adding 2 steps over CR LF. When no break is left, IndexOf gives -1, so the sum
-                ' is 1 and the loop ends.
-                ReturnSpace = Book.IndexOf(Environment.NewLine, ReturnSpace) + 2
+                ' Adding the length of the line break steps over it. When no break is left,
+                ' IndexOf gives -1, so the sum is one less than that length and the loop ends.
+                ReturnSpace = Book.IndexOf(Environment.NewLine, ReturnSpace) + Environment.NewLine.Length
 
-                If ReturnSpace = 1 Then
+                If ReturnSpace = Environment.NewLine.Length - 1 Then
 
                     Exit Do
 
