@@ -9,13 +9,20 @@ Friend Module Drive
     ''' window that it opens; that window is closed after the last step.
     ''' </summary>
     Friend Sub Train(ByVal mode As Byte, ByVal ParamArray steps() As Action(Of Training))
+        Failure = Nothing
         Using menu As New MenuSelection
             menu.Show()
             Dim actions = steps.Concat({Sub(f As Training) f.Close()}).Select(Function(s) New Action(Sub() s(Application.OpenForms.OfType(Of Training).Single())))
             Later(actions.ToArray())
             menu.Controls.OfType(Of Button).Single(Function(b) b.Tag = CStr(mode)).PerformClick()
         End Using
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
+
+    ''' <summary>
+    ''' The first exception that a step threw. The later steps still run, so that the window closes.
+    ''' </summary>
+    Private Failure As Exception
 
     ''' <summary>
     ''' Runs the first action on the next tick, and each other a moment after the one before has
@@ -27,16 +34,21 @@ Friend Module Drive
         AddHandler t.Tick, Sub()
                                t.Dispose()
                                Later(actions.Skip(1).ToArray())
-                               actions(0)()
+                               Try
+                                   actions(0)()
+                               Catch ex As Exception
+                                   If Failure Is Nothing Then Failure = ex
+                               End Try
                            End Sub
         t.Start()
     End Sub
 
     ''' <summary>
-    ''' Closes the open message box and returns its text.
+    ''' Closes the open message box and returns its text, or Nothing where none is open.
     ''' </summary>
     Friend Function CloseMessage() As String
-        Dim box = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType().Name = "MessageBoxForm")
+        Dim box = Application.OpenForms.Cast(Of Form).SingleOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+        If box Is Nothing Then Return Nothing
         CloseMessage = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
         box.Close()
     End Function

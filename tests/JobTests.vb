@@ -169,6 +169,7 @@ Public Class JobTests
         End Try
         Assert.Contains("自作の本", listed)
         Assert.Equal("新規アップロード", listed.Last())
+        Assert.Single(listed, "新規アップロード")
         Assert.Equal("　自作の本の一行目" & vbLf & "　二行目", Book)
     End Sub
 
