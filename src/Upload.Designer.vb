@@ -78,6 +78,7 @@ Partial Class Upload
         Me.Name = "Upload"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "新規アップロード"
+        Me.TopMost = True
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -6,7 +6,8 @@ Friend Module Drive
 
     ''' <summary>
     ''' Opens the start window, presses the button of the mode, and runs each step on the Training
-    ''' window that it opens; that window is closed after the last step.
+    ''' window that it opens; that window is closed after the last step. Messages are pumped until
+    ''' it has closed.
     ''' </summary>
     Friend Sub Train(ByVal mode As Byte, ByVal ParamArray steps() As Action(Of Training))
         Failure = Nothing
@@ -15,6 +16,11 @@ Friend Module Drive
             Dim actions = steps.Concat({Sub(f As Training) f.Close()}).Select(Function(s) New Action(Sub() s(Application.OpenForms.OfType(Of Training).Single())))
             Later(actions.ToArray())
             menu.Controls.OfType(Of Button).Single(Function(b) b.Tag = CStr(mode)).PerformClick()
+            Dim opened = Application.OpenForms.OfType(Of Training).Single()
+            Do Until opened.IsDisposed
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
         End Using
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
