@@ -812,9 +812,10 @@ Public Class Training
 
                 ' Adding the length of the line break steps over it. When no break is left,
                 ' IndexOf gives -1, so the sum is one less than that length and the loop ends.
+                ' A break at the very end of the book leaves nothing to indent, so it ends too.
                 ReturnSpace = Book.IndexOf(Environment.NewLine, ReturnSpace) + Environment.NewLine.Length
 
-                If ReturnSpace = Environment.NewLine.Length - 1 Then
+                If ReturnSpace = Environment.NewLine.Length - 1 Or ReturnSpace = Book.Length Then
 
                     Exit Do
 

@@ -145,7 +145,7 @@ Public Class JobTests
     Public Sub UploadedBookIsListedAndReadWithTheLicence()
         Dim folder = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "/SpeedReadingMaster/"
         Dim source = IO.Path.Combine(IO.Path.GetTempPath(), "自作の本.txt")
-        IO.File.WriteAllText(source, "自作の本の一行目" & vbLf & "二行目")
+        IO.File.WriteAllText(source, "自作の本の一行目" & vbLf & "二行目" & vbLf)
         Dim listed As Object() = Nothing
         DisarmFlag = True
         Try
@@ -170,7 +170,7 @@ Public Class JobTests
         Assert.Contains("自作の本", listed)
         Assert.Equal("新規アップロード", listed.Last())
         Assert.Single(listed, "新規アップロード")
-        Assert.Equal("　自作の本の一行目" & vbLf & "　二行目", Book)
+        Assert.Equal("　自作の本の一行目" & vbLf & "　二行目" & vbLf, Book)
     End Sub
 
     <Fact>
