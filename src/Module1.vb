@@ -116,9 +116,9 @@ Module Module1
     ''' <summary>
     ''' Blocks the calling thread; on the UI thread the window stops repainting meanwhile.
     ''' </summary>
-    <DllImport("kernel32", EntryPoint:="Sleep", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Sub Sleep(ByVal dwMilliseconds As Long)
+    <DllImport("kernel32", EntryPoint:="Sleep", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Sub Sleep(ByVal dwMilliseconds As Integer)
     End Sub
-    <DllImport("winmm.dll", EntryPoint:="timeGetTime", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Function timeGetTime() As Long
+    <DllImport("winmm.dll", EntryPoint:="timeGetTime", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> Public Function timeGetTime() As Integer
     End Function
     Public RemovedChars As Integer
     Public ReturnCounter As Integer
