@@ -1073,9 +1073,11 @@ Public Class Training
     End Sub
 
     ''' <summary>
-    ''' Saves the settings of the current mode on close.
+    ''' Saves the settings of the current mode on close, and ends a running loop as 停止 does.
     ''' </summary>
     Private Sub Training_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+
+        StopFlag = True
 
         InputMemorise()
 

@@ -86,6 +86,22 @@ Public Class JobTests
         Assert.Equal(positions(0), positions(1))
         Assert.NotEqual(positions(1), positions(2))
         Assert.True(StopFlag)
+
+        ' Closing the window while groups run ends the run as 停止 does; the guard ends a run left
+        ' going.
+        Dim leftRunning = False
+        Dim guard As New Timer With {.Interval = 3000}
+        AddHandler guard.Tick, Sub()
+                                   guard.Stop()
+                                   leftRunning = True
+                                   StopFlag = True
+                               End Sub
+        Train(2, Sub(f)
+                     guard.Start()
+                     f.StartButton.PerformClick()
+                 End Sub)
+        guard.Dispose()
+        Assert.False(leftRunning)
     End Sub
 
     <Fact>
