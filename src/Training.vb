@@ -642,7 +642,10 @@ Public Class Training
 
                         ' RandomUpperLimit is TotalCharacters - CharNumbers, and Next excludes its
                         ' upper bound. A group taken this way always ends inside the book. Index 0
-                        ' is never chosen because the lower bound is 1.
+                        ' is never chosen because the lower bound is 1. The limit is taken again for
+                        ' each group, as the group size stays editable while training runs.
+                        RandomUpperLimit = TotalCharacters - CharNumbers
+
                         SpiltBook = Book.Substring(RandomDisplay.Next(1, RandomUpperLimit), CharNumbers)
 
                     End If
@@ -712,8 +715,11 @@ Public Class Training
                         End If
 
                         ' Each step adds 0.1 pt and waits ZoomUpSpeed ms, which is 10, 30 or 50 by
-                        ' the menu choice. The loop ends when the size equals CharSize.
+                        ' the menu choice. The loop ends when the size reaches CharSize, or after
+                        ' one step when the start size is already above it.
                         ZoomCharSize = ZoomCharSize + 0.1
+
+                        ZoomFont.Dispose()
 
                         ZoomFont = New Font(FontCollection.Families(0), CType(ZoomCharSize, Single))
 
@@ -733,7 +739,7 @@ Public Class Training
 
                         Thread.Sleep(ZoomUpSpeed)
 
-                    Loop Until ZoomCharSize = CharSize
+                    Loop Until ZoomCharSize >= CharSize
 
                     ' After the zoom, the next group starts from the start size again. The
                     ' full-size group stays on screen for the normal group interval.

@@ -118,9 +118,9 @@ Public Class RuleTests
 
     ''' <summary>
     ''' Runs zoom-up groups of the first book at full speed with a licence, and samples the group
-    ''' on screen and its size at every message pump.
+    ''' on screen and its size at every message pump. A raised size is set once the groups run.
     ''' </summary>
-    Private Function ZoomGroups(ByVal pattern As String, ByVal groupSize As Integer, ByVal sizes As List(Of Decimal)) As List(Of String)
+    Private Function ZoomGroups(ByVal pattern As String, ByVal groupSize As Integer, ByVal sizes As List(Of Decimal), Optional ByVal startSize As String = "11", Optional ByVal raisedSize As Integer = 0) As List(Of String)
         Dim groups As New List(Of String)
         Dim sample As New Timer With {.Interval = 1}
         AddHandler sample.Tick, Sub()
@@ -133,12 +133,13 @@ Public Class RuleTests
                 f.SpeedNUD.Value = 10000
                 f.CharNumbersNUD.Value = groupSize
                 f.PatternCB.Text = pattern
-                f.StartCharSizeCB.Text = "11"
+                f.StartCharSizeCB.Text = startSize
                 f.ZoomUpSpeedCB.Text = "速い"
                 PreZoom = Nothing
                 sample.Start()
                 f.StartButton.PerformClick()
             End Sub}
+        If raisedSize > 0 Then steps.Add(Sub(f) f.CharNumbersNUD.Value = raisedSize)
         ' The groups run for ten more ticks before 一時停止 and 停止.
         steps.AddRange(Enumerable.Repeat(Of Action(Of Training))(Sub(f) f.Refresh(), 10))
         steps.Add(Sub(f) f.StartButton.PerformClick())
@@ -167,6 +168,10 @@ Public Class RuleTests
         ' With groups of 5 the eighth would overrun the 42 characters, so it is cut to 2.
         groups = ZoomGroups("ズームアップ", 5, sizes)
         Assert.Equal({Book.Substring(35, 5), Book.Substring(40), Book.Substring(0, 5)}, groups.Skip(7).Take(3))
+
+        ' A start size above the character size ends each zoom after one step.
+        groups = ZoomGroups("ズームアップ", 5, sizes, "13")
+        Assert.True(groups.Count > 8)
     End Sub
 
     <Fact>
@@ -177,6 +182,11 @@ Public Class RuleTests
                                Assert.Equal(5, g.Length)
                                Assert.Contains(g, Book, StringComparison.Ordinal)
                            End Sub)
+
+        ' Groups stay inside the book when their size is raised while they run.
+        groups = ZoomGroups("ランダムズームアップ", 3, New List(Of Decimal), raisedSize:=20)
+        Assert.Contains(groups, Function(g) g.Length = 20)
+        Assert.All(groups, Sub(g) Assert.Contains(g, Book, StringComparison.Ordinal))
     End Sub
 
     <Fact>
