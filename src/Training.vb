@@ -969,6 +969,9 @@ Public Class Training
 
             InputCheckFlag = False
 
+            ' No book is loaded, so the checks after this one see an empty book.
+            Book = ""
+
         ElseIf BookCategoryCB.Text = "アップロード" And BookCB.Text <> "新規アップロード" Then
 
             ' The file name is rebuilt by adding .txt back to the listed name. This matches how

@@ -43,6 +43,8 @@ Public Class RuleTests
                                              f.BookCategoryCB.Text = "アップロード"
                                              f.BookCB.Text = "短い本"
                                          End Sub))
+            ' As in a new run of the program, no book has been loaded yet.
+            Book = Nothing
             Dim refused = StartRefused(6, Sub(f)
                                               f.BookCategoryCB.Text = "アップロード"
                                               f.BookCB.Text = "新規アップロード"
