@@ -247,6 +247,11 @@ Public Class Training
         ' so reading goes on from the same position.
         If StartButtonInitiateFlag = True Then
 
+            ' The graphics of the run before is no longer drawn on.
+            If GraphicalPage IsNot Nothing Then
+                GraphicalPage.Dispose()
+            End If
+
             GraphicalPage = CreateGraphics()
 
             ' Each page is centred on the form: Width - Width / 2 - 378 equals Width / 2 - 756 /
