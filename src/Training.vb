@@ -54,13 +54,9 @@ Public Class Training
                 BookCB.Items.Clear()
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles _
                                  (My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & "\SpeedReadingMaster")
-                    Dim file As String
-                    Dim fileLoc As Object
-                    file = foundFile
                     ' Keeps only the file name after the last directory separator and drops
                     ' .txt. For example, ...\SpeedReadingMaster\本.txt is listed as 本.
-                    fileLoc = file.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1
-                    file = file.Substring(fileLoc)
+                    Dim file As String = foundFile.Substring(foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
                     file = file.Replace(".txt", "")
                     BookCB.Items.Add(file)
                 Next
@@ -726,7 +722,7 @@ Public Class Training
 
                         ZoomFont.Dispose()
 
-                        ZoomFont = New Font(FontCollection.Families(0), CType(ZoomCharSize, Single))
+                        ZoomFont = New Font(FontCollection.Families(0), ZoomCharSize)
 
                         If MenuID = 1 Then
 
