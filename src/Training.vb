@@ -158,7 +158,7 @@ Public Class Training
 
     Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
 
-        Dim SpiltBook As String
+        Dim SplitBook As String
 
         ' InputCheck clears this flag on any failure and shows every message that applies, not
         ' only the first.
@@ -491,15 +491,15 @@ Public Class Training
                     ' Absolute index in Book where the next group starts.
                     PreZoomLength = SpacePositionFrom + ZoomLength
 
-                    SpiltBook = Book.Substring(SpacePositionFrom, ZoomLength)
+                    SplitBook = Book.Substring(SpacePositionFrom, ZoomLength)
 
                     If MenuID = 5 Then
-                        GraphicalPage.DrawString(SpiltBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Vertical)
-                        GraphicalPage.MeasureString(SpiltBook, FormerFont, GraphicalAreaBook, Vertical, ZoomCharacters, ZoomLines)
+                        GraphicalPage.DrawString(SplitBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Vertical)
+                        GraphicalPage.MeasureString(SplitBook, FormerFont, GraphicalAreaBook, Vertical, ZoomCharacters, ZoomLines)
 
                     ElseIf MenuID = 6 Then
-                        GraphicalPage.DrawString(SpiltBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
-                        GraphicalPage.MeasureString(SpiltBook, FormerFont, GraphicalAreaBook, Horizontal, ZoomCharacters, ZoomLines)
+                        GraphicalPage.DrawString(SplitBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
+                        GraphicalPage.MeasureString(SplitBook, FormerFont, GraphicalAreaBook, Horizontal, ZoomCharacters, ZoomLines)
 
                     End If
 
@@ -611,13 +611,13 @@ Public Class Training
                         ' short to the remaining characters.
                         If CharPosition + CharNumbers < TotalCharacters Then
 
-                            SpiltBook = Book.Substring(CharPosition, CharNumbers)
+                            SplitBook = Book.Substring(CharPosition, CharNumbers)
 
                             CharPosition = CharPosition + CharNumbers
 
                         ElseIf CharPosition + CharNumbers = TotalCharacters Then
 
-                            SpiltBook = Book.Substring(CharPosition, CharNumbers)
+                            SplitBook = Book.Substring(CharPosition, CharNumbers)
 
                             CharPosition = 0
 
@@ -631,7 +631,7 @@ Public Class Training
 
                             Else
 
-                                SpiltBook = Book.Substring(CharPosition, TotalCharacters - CharPosition)
+                                SplitBook = Book.Substring(CharPosition, TotalCharacters - CharPosition)
 
                                 CharPosition = 0
 
@@ -647,19 +647,19 @@ Public Class Training
                         ' each group, as the group size stays editable while training runs.
                         RandomUpperLimit = TotalCharacters - CharNumbers
 
-                        SpiltBook = Book.Substring(RandomDisplay.Next(1, RandomUpperLimit), CharNumbers)
+                        SplitBook = Book.Substring(RandomDisplay.Next(1, RandomUpperLimit), CharNumbers)
 
                     End If
 
                 ElseIf DisplayPattern = 2 And ZoomCharSize <> StartCharSize Then
 
-                    SpiltBook = PreZoom
+                    SplitBook = PreZoom
 
                 End If
 
                 If DisplayPattern = 2 And ZoomCharSize = StartCharSize Then
 
-                    PreZoom = SpiltBook
+                    PreZoom = SplitBook
 
                 End If
 
@@ -669,13 +669,13 @@ Public Class Training
 
                         Me.Refresh()
 
-                        GraphicalPage.DrawString(SpiltBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Vertical)
+                        GraphicalPage.DrawString(SplitBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Vertical)
 
                     ElseIf MenuID = 2 Then
 
                         Me.Refresh()
 
-                        GraphicalPage.DrawString(SpiltBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
+                        GraphicalPage.DrawString(SplitBook & "　", FormerFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
 
                     End If
 
@@ -728,13 +728,13 @@ Public Class Training
 
                             Me.Refresh()
 
-                            GraphicalPage.DrawString(SpiltBook & "　", ZoomFont, Brushes.Black, GraphicalLayoutBook, Vertical)
+                            GraphicalPage.DrawString(SplitBook & "　", ZoomFont, Brushes.Black, GraphicalLayoutBook, Vertical)
 
                         ElseIf MenuID = 2 Then
 
                             Me.Refresh()
 
-                            GraphicalPage.DrawString(SpiltBook & "　", ZoomFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
+                            GraphicalPage.DrawString(SplitBook & "　", ZoomFont, Brushes.Black, GraphicalLayoutBook, Horizontal)
 
                         End If
 
