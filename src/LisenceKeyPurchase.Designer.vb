@@ -10,7 +10,6 @@ Partial Class LisenceKeyPurchase
                 components.Dispose()
             End If
         Finally
-            ' Finally makes the base Dispose run even if disposing components throws.
             MyBase.Dispose(disposing)
         End Try
     End Sub
@@ -55,8 +54,5 @@ Partial Class LisenceKeyPurchase
         Me.ResumeLayout(False)
 
     End Sub
-    ''' <summary>
-    ''' WithEvents lets the Handles clause in the code file attach the click handler.
-    ''' </summary>
     Friend WithEvents ForSpeedReadingMaster As System.Windows.Forms.Button
 End Class

@@ -46,13 +46,7 @@ Module Module1
         {"芥川竜之介_文部省の仮名遣改定案について", "小川未明_文章を作る人々の根本用意", "織田作之助_大阪の可能性", "折口信夫_辞書", "折口信夫_方言",
          "二葉亭四迷_エスペラントの話", "二葉亭四迷_余が翻訳の標準"}
 
-    ''' <summary>
-    ''' The As clause covers every name in the list, so both are String.
-    ''' </summary>
     Public UploadBook, Book As String
-    ''' <summary>
-    ''' UShort holds at most 65535; VB checks overflow, so exceeding it throws instead of wrapping.
-    ''' </summary>
     Public ReadPerMin, CharNumbers, CharInterval As UShort
     Public CharSize As Byte
     Public StopFlag As Boolean
